@@ -353,4 +353,55 @@ L0:
         Return False
     End Function
 
+    ''' <summary>
+    ''' Fills FoodNames from food.dat's records in group order, FoodScale from scale.dat and
+    ''' FoodNicname from nicname.dat, whose lines hold an alias and its food numbers. The aliases
+    ''' are sorted as indexfrm's binary search compares them.
+    ''' </summary>
+    Public Sub LoadFoodData()
+        Dim rec As FoodProperty
+        Dim recs, i, j As Integer
+        FileOpen(1, FoodDataDir & "food.dat", OpenMode.Random, OpenAccess.Read, OpenShare.LockReadWrite, Len(rec))
+        ReDim FoodNames(GROUP_NUM)
+        recs = 0
+        For i = 0 To GROUP_NUM
+            ReDim FoodNames(i)(EACH_GROUP_NUM(i) - 1)
+            For j = 0 To EACH_GROUP_NUM(i) - 1
+                recs += 1
+                FileGet(1, rec, recs)
+                FoodNames(i)(j) = Trim(rec.Name)
+            Next
+        Next
+        FileClose(1)
+        i = 0
+        For Each buffer In ReadDataFile("scale.dat")
+            FoodScale(i).Scale = buffer(0)
+            FoodScale(i).Unit = buffer(1)
+            i += 1
+        Next
+        i = 0
+        For Each buffer In ReadDataFile("nicname.dat")
+            FoodNicname(i).NicName = buffer(0)
+            FoodNicname(i).NicNum = buffer.Length - 1
+            ReDim FoodNicname(i).FoodNum(buffer.Length - 2)
+            For j = 1 To buffer.Length - 1
+                FoodNicname(i).FoodNum(j - 1) = CInt(buffer(j))
+            Next
+            i += 1
+        Next
+        Array.Sort(FoodNicname, Function(a, b) StrComp(a.NicName, b.NicName, CompareMethod.Text))
+    End Sub
+
+    Private Function ReadDataFile(ByVal FileName As String) As List(Of String())
+        ReadDataFile = New List(Of String())
+        Using MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(
+                  FoodDataDir & FileName, System.Text.Encoding.Default)
+            MyReader.TextFieldType = FileIO.FieldType.Delimited
+            MyReader.SetDelimiters(",")
+            While Not MyReader.EndOfData
+                ReadDataFile.Add(MyReader.ReadFields())
+            End While
+        End Using
+    End Function
+
 End Module
