@@ -6,11 +6,12 @@ Public Class StartTests
         Dim formats As New List(Of String), location As Point
         OnThread(
             Sub()
+                Dim splash = My.MyProject.Forms.Splashfrm
+                AddHandler splash.VisibleChanged, Sub() splashSeen = splashSeen Or splash.Visible
                 Dim timer As New Timer With {.Interval = 100}
                 AddHandler timer.Tick,
                     Sub()
                         Dim forms = Application.OpenForms.Cast(Of Form).ToArray
-                        splashSeen = splashSeen Or forms.Any(Function(f) TypeOf f Is Splashfrm)
                         For Each f In forms
                             If TypeOf f Is mainfrm AndAlso f.Visible AndAlso splashSeen AndAlso Not forms.Any(Function(s) TypeOf s Is Splashfrm AndAlso s.Visible) Then
                                 timer.Stop()

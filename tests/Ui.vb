@@ -11,8 +11,9 @@ Module Ui
     Sub Run(body As Action)
         OnThread(Sub()
                      Try
-                         FoodDataDir = AppDomain.CurrentDomain.BaseDirectory
+                         FoodDataDir = IO.Path.GetDirectoryName(GetType(mainfrm).Assembly.Location) & IO.Path.DirectorySeparatorChar
                          LoadFoodData()
+                         Arguments()
                          Main.Show()
                          body()
                      Finally
@@ -46,17 +47,17 @@ Module Ui
     ''' </summary>
     Function Answer(action As Action, ParamArray answers() As Func(Of Form, Boolean)) As List(Of String)
         Dim seen As New List(Of String)
-        Dim handled As New HashSet(Of Form)
+        Dim last As Form = Nothing
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick,
             Sub()
                 For Each f In Application.OpenForms.Cast(Of Form).ToArray
-                    If f.Modal AndAlso f.Visible AndAlso Not handled.Contains(f) Then
+                    If f.Modal AndAlso f.Visible AndAlso f IsNot last Then
                         If seen.Count = answers.Length Then
                             seen.Add("unexpected: " & Message(f))
                             f.Close()
                         ElseIf answers(seen.Count)(f) Then
-                            handled.Add(f)
+                            last = f
                             seen.Add(Message(f))
                         End If
                         Exit For
@@ -84,4 +85,52 @@ Module Ui
                    Return True
                End Function
     End Function
+
+    ''' <summary>An answer that clicks the window's button with the given text.</summary>
+    Function Press(text As String) As Func(Of Form, Boolean)
+        Return Function(f)
+                   Dim button = Controls(f).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = text)
+                   f.BeginInvoke(New Action(AddressOf button.PerformClick))
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>An answer to a file dialog that picks the given path.</summary>
+    Function Choose(path As String) As Func(Of Form, Boolean)
+        Return Function(f)
+                   Controls(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                   Return Press(If(Controls(f).OfType(Of Button).Any(Function(b) b.Text.Contains("Save")), "Save", "Open"))(f)
+               End Function
+    End Function
+
+    Function Controls(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) Controls(c).Prepend(c))
+    End Function
+
+    ''' <summary>Raises a control's protected event method, as a user's double-click or key does.</summary>
+    Sub Fire(control As Control, method As String, args As EventArgs)
+        control.GetType.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {args})
+    End Sub
+
+    ''' <summary>Adds foods by number through foodlistfrm's OK, closing each weight dialog.</summary>
+    Sub Fill(ParamArray foods() As Integer)
+        For Each food In foods
+            My.MyProject.Forms.foodlistfrm.FoodListBox.Items.Clear()
+            My.MyProject.Forms.foodlistfrm.FoodListBox.Items.Add(New DictionaryEntry(food, NumtoName(food)))
+            My.MyProject.Forms.foodlistfrm.Show()
+            My.MyProject.Forms.foodlistfrm.FoodListBox.SelectedIndex = 0
+            Answer(AddressOf My.MyProject.Forms.foodlistfrm.FoodOKButton.PerformClick, Reply(DialogResult.Cancel))
+        Next
+    End Sub
+
+    ''' <summary>A grid column's cell values, total row first.</summary>
+    Function Column(col As Integer) As List(Of String)
+        Return Main.dGmenu.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(col).Value)).ToList
+    End Function
+
+    ''' <summary>Sets the program's command-line arguments, as a start with them would.</summary>
+    Sub Arguments(ParamArray args() As String)
+        GetType(ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            SetValue(My.MyProject.Application, New ObjectModel.ReadOnlyCollection(Of String)(args))
+    End Sub
 End Module

@@ -1,0 +1,139 @@
+Public Class JobTests
+    Private Shared ReadOnly Property Index As indexfrm
+        Get
+            Return My.MyProject.Forms.indexfrm
+        End Get
+    End Property
+
+    Private Shared ReadOnly Property FoodList As foodlistfrm
+        Get
+            Return My.MyProject.Forms.foodlistfrm
+        End Get
+    End Property
+
+    Private Shared Function Listed() As List(Of DictionaryEntry)
+        Return FoodList.FoodListBox.Items.Cast(Of DictionaryEntry).ToList
+    End Function
+
+    <Fact>
+    Sub Job2_DoubleClickedGroupListsItsFoodsNumberedAcrossGroups()
+        Run(Sub()
+                Main.MenufoodSelect.PerformClick()
+                Index.IndexListBox.SelectedIndex = 1
+                Fire(Index.IndexListBox, "OnDoubleClick", EventArgs.Empty)
+                Assert.True(FoodList.Visible)
+                Assert.Equal(Enumerable.Range(41, 14), Listed.Select(Function(d) CInt(d.Key)))
+                Assert.Equal("さつまいも（生）", Listed(0).Value)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Job3_AliasSearchListsItsFoodsRefusesUnknownAndEmptyListsGroup()
+        Run(Sub()
+                Main.MenufoodSelect.PerformClick()
+                Index.SearchFoodTextBox.Text = "精白米"
+                Fire(Index, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                Assert.Equal({1, 2, 3}, Listed.Select(Function(d) CInt(d.Key)))
+                Assert.Equal("精白米（めし）", Listed(1).Value)
+                Index.SearchFoodTextBox.Text = "ないもの"
+                Assert.Equal({"「ないもの」は見あたりません。"}, Answer(AddressOf Index.IndexOKButton.PerformClick, Reply(DialogResult.OK)))
+                Assert.Empty(Listed)
+                Index.IndexOKButton.PerformClick()
+                Assert.Equal(40, Listed.Count)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Job4_PickedFoodFillsRowFor100GramsThenAsksWeight()
+        Run(Sub()
+                FoodList.FoodListBox.Items.Add(New DictionaryEntry(41, NumtoName(41)))
+                FoodList.FoodListBox.SelectedIndex = 0
+                Assert.Equal({"使用重量:さつまいも（生）"}, Answer(Sub() Fire(FoodList, "OnKeyDown", New KeyEventArgs(Keys.Enter)), Reply(DialogResult.Cancel)))
+                Assert.Equal("さつまいも（生）", Main.dGmenu(0, 1).Value)
+                Assert.Equal(100.0, CDbl(Main.dGmenu(4, 1).Value))
+                Assert.Equal(91.0, CDbl(Main.dGmenu(5, 1).Value))
+                Assert.Equal("", Main.dGmenu(19, 1).Value)
+                Assert.Equal(3, Main.dGmenu.RowCount)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Job5_WeightByFractionOfPortionOrTypedGramsRecomputesRowAndTotals()
+        Run(Sub()
+                Fill(162, 41)
+                Main.dGmenu.CurrentCell = Main.dGmenu(0, 1)
+                Dim apple = Function(f As Form)
+                                Dim w = DirectCast(f, weightfrm)
+                                w.SizeGet.SelectedIndex = 1
+                                w.WeightGet.Text = "1/2"
+                                w.WeightOKButton.PerformClick()
+                                Return True
+                            End Function
+                Answer(AddressOf Main.MenuWeightEdit.PerformClick, apple)
+                Assert.Equal({"中", "1/2", "個"}, {Main.dGmenu(1, 1).Value, Main.dGmenu(2, 1).Value, Main.dGmenu(3, 1).Value})
+                Assert.Equal(60.0, CDbl(Main.dGmenu(4, 1).Value), 6)
+                Assert.Equal(28.8, CDbl(Main.dGmenu(5, 1).Value), 6)
+                Assert.Equal(28.8 + 91, CDbl(Main.dGmenu(5, 0).Value), 6)
+                Main.dGmenu.CurrentCell = Main.dGmenu(0, 2)
+                Dim typed = Function(f As Form)
+                                DirectCast(f, weightfrm).WeightInput.Text = "50"
+                                DirectCast(f, weightfrm).WeightOKButton.PerformClick()
+                                Return True
+                            End Function
+                Answer(AddressOf Main.MenuWeightEdit.PerformClick, typed)
+                Assert.Equal(45.5, CDbl(Main.dGmenu(5, 2).Value), 6)
+                Assert.Equal(28.8 + 45.5, CDbl(Main.dGmenu(5, 0).Value), 6)
+                Dim empty = Function(f As Form)
+                                DirectCast(f, weightfrm).WeightGet.Text = ""
+                                DirectCast(f, weightfrm).WeightInput.Text = ""
+                                f.BeginInvoke(New Action(AddressOf DirectCast(f, weightfrm).WeightOKButton.PerformClick))
+                                Return True
+                            End Function
+                Assert.Equal({"使用重量:さつまいも（生）", "使用重量が設定されていません。", "使用重量:さつまいも（生）"},
+                             Answer(AddressOf Main.MenuWeightEdit.PerformClick, empty, Reply(DialogResult.OK), Reply(DialogResult.Cancel)))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Job6_RowsDeletedAfterConfirmInsertedSpanDeletedAndCopied()
+        Run(Sub()
+                Fill(1, 41, 162)
+                Main.dGmenu.CurrentCell = Main.dGmenu(0, 2)
+                Assert.Equal({"《さつまいも（生）》を削除します。"}, Answer(AddressOf Main.MenufoodDelete.PerformClick, Reply(DialogResult.Cancel)))
+                Assert.Equal(5, Main.dGmenu.RowCount)
+                Answer(AddressOf Main.MenufoodDelete.PerformClick, Reply(DialogResult.OK))
+                Assert.Equal({"【合計】", "精白米（米）", "りんご（生）", Nothing}, Column(0))
+                Assert.Equal(301 + 48, CDbl(Main.dGmenu(5, 0).Value))
+                Main.MenuItemInsert.PerformClick()
+                Assert.Equal({"【合計】", "精白米（米）", Nothing, "りんご（生）", Nothing}, Column(0))
+                Main.dGmenu.ClearSelection()
+                Main.dGmenu(0, 1).Selected = True
+                Main.dGmenu(5, 1).Selected = True
+                Main.MenufoodCopy.PerformClick()
+                Assert.Contains("精白米（米）", Clipboard.GetText)
+                Assert.Contains("301", Clipboard.GetText)
+                Main.dGmenu(0, 3).Selected = True
+                Assert.Equal({"【 精白米（米） ～ りんご（生） 】を一括削除します。"}, Answer(AddressOf Main.MenuAllFoodDelete.PerformClick, Reply(DialogResult.OK)))
+                Assert.Equal({"【合計】", Nothing}, Column(0))
+                Main.MenuAllFoodSelect.PerformClick()
+                Assert.Equal({"合計行は削除できません。"}, Answer(AddressOf Main.MenuAllFoodDelete.PerformClick, Reply(DialogResult.OK)))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Job7_NameSetsTitleAndEmptyNameIsRefused()
+        Run(Sub()
+                Dim name = Function(text As String) Function(f As Form)
+                                                        DirectCast(f, namechange).MenuNameChangeTBox.Text = text
+                                                        f.BeginInvoke(New Action(AddressOf DirectCast(f, namechange).OK_Button.PerformClick))
+                                                        Return True
+                                                    End Function
+                Dim seen = Answer(AddressOf Main.MenuNameSet.PerformClick, name(""), Reply(DialogResult.OK), Reply(DialogResult.Cancel))
+                Assert.Equal("新しい献立名が設定されていません。", seen(1))
+                Assert.Equal("APPRONeasy Ver.1.0: 【献立名未設定】", Main.Text)
+                Answer(AddressOf Main.MenuNameSet.PerformClick, name("朝食,A"))
+                Assert.Equal("APPRONeasy Ver.1.0: 【朝食，A】", Main.Text)
+                Assert.True(EditFlag)
+            End Sub)
+    End Sub
+End Class
