@@ -15,6 +15,15 @@ Public Class JobTests
         Return FoodList.FoodListBox.Items.Cast(Of DictionaryEntry).ToList
     End Function
 
+    ''' <summary>An answer to the weight dialog that sets half of the second portion size.</summary>
+    Private Shared Function HalfMedium(f As Form) As Boolean
+        Dim w = DirectCast(f, weightfrm)
+        w.SizeGet.SelectedIndex = 1
+        w.WeightGet.Text = "1/2"
+        w.WeightOKButton.PerformClick()
+        Return True
+    End Function
+
     <Fact>
     Sub Job2_DoubleClickedGroupListsItsFoodsNumberedAcrossGroups()
         Run(Sub()
@@ -62,14 +71,7 @@ Public Class JobTests
         Run(Sub()
                 Fill(162, 41)
                 Main.dGmenu.CurrentCell = Main.dGmenu(0, 1)
-                Dim apple = Function(f As Form)
-                                Dim w = DirectCast(f, weightfrm)
-                                w.SizeGet.SelectedIndex = 1
-                                w.WeightGet.Text = "1/2"
-                                w.WeightOKButton.PerformClick()
-                                Return True
-                            End Function
-                Answer(AddressOf Main.MenuWeightEdit.PerformClick, apple)
+                Answer(AddressOf Main.MenuWeightEdit.PerformClick, AddressOf HalfMedium)
                 Assert.Equal({"中", "1/2", "個"}, {Main.dGmenu(1, 1).Value, Main.dGmenu(2, 1).Value, Main.dGmenu(3, 1).Value})
                 Assert.Equal(60.0, CDbl(Main.dGmenu(4, 1).Value), 6)
                 Assert.Equal(28.8, CDbl(Main.dGmenu(5, 1).Value), 6)
@@ -134,6 +136,40 @@ Public Class JobTests
                 Answer(AddressOf Main.MenuNameSet.PerformClick, name("朝食,A"))
                 Assert.Equal("APPRONeasy Ver.1.0: 【朝食，A】", Main.Text)
                 Assert.True(EditFlag)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Job8_SavedMenuClosesAndOpensAgainByMenuOrCommandLineAndOtherFilesAreRefused()
+        Dim folder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, IO.Path.GetRandomFileName)).FullName
+        Dim path = IO.Path.Combine(folder, "朝食.ame")
+        Dim grid = Function() Main.dGmenu.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.FormattedValue))).ToList
+        Dim saved As List(Of String) = Nothing
+        Run(Sub()
+                Fill(162, 41)
+                Main.dGmenu.CurrentCell = Main.dGmenu(0, 1)
+                Answer(AddressOf Main.MenuWeightEdit.PerformClick, AddressOf HalfMedium)
+                Main.MenuItemInsert.PerformClick()
+                saved = grid()
+                Answer(AddressOf Main.MenuSaveAs.PerformClick, Choose(path))
+                Assert.Equal("APPRONeasy Ver.1.0: 【朝食】", Main.Text)
+                Main.MenuFileClose.PerformClick()
+                Assert.Equal({"【合計】", Nothing}, Column(0))
+                Answer(AddressOf Main.MenuFileOpen.PerformClick, Choose(path))
+                Assert.Equal(saved, grid())
+                IO.File.WriteAllText(IO.Path.Combine(folder, "other.ame"), "text,1" & vbCrLf)
+                Assert.Equal("このファイルはAPPRONeasyのファイルではありません。",
+                             Answer(AddressOf Main.MenuFileOpen.PerformClick, Choose(IO.Path.Combine(folder, "other.ame")), Reply(DialogResult.OK))(1))
+            End Sub)
+        Run(Sub()
+                Main.Dispose()
+                Arguments(path)
+                Main.Show()
+                Assert.Equal(saved, grid())
+                Main.MenuItemInsert.PerformClick()
+                Main.MenuFileSave.PerformClick()
+                Assert.Equal("APPRONeasyV1, 4", IO.File.ReadAllLines(path)(0))
+                Assert.False(EditFlag)
             End Sub)
     End Sub
 End Class

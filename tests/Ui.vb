@@ -18,8 +18,8 @@ Module Ui
                          body()
                      Finally
                          EditFlag = False
-                         For Each f In Application.OpenForms.Cast(Of Form).ToArray
-                             f.Dispose()
+                         For Each field In My.MyProject.Forms.GetType.GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+                             TryCast(field.GetValue(My.MyProject.Forms), Form)?.Dispose()
                          Next
                      End Try
                  End Sub)
