@@ -172,4 +172,27 @@ Public Class JobTests
                 Assert.False(EditFlag)
             End Sub)
     End Sub
+
+    <Fact>
+    Sub Job10_QuitAsksToSaveEditsAndWindowsComeBackWhereTheyWereLeft()
+        Run(Sub()
+                Fill(41)
+                Dim first = Main
+                first.Location = New Point(90, 110)
+                Index.Show()
+                Index.Location = New Point(300, 200)
+                FoodList.Location = New Point(500, 220)
+                Assert.Equal({"作業中の献立データを保存しますか?"}, Answer(AddressOf Main.MenuEnd.PerformClick, Reply(DialogResult.Cancel)))
+                Assert.True(first.Visible)
+                Answer(AddressOf first.Close, Reply(DialogResult.No))
+                Assert.True(first.IsDisposed)
+                Index.Dispose()
+                FoodList.Dispose()
+                Main.Show()
+                Index.Show()
+                FoodList.FoodListBox.Items.Add(New DictionaryEntry(41, NumtoName(41)))
+                FoodList.Show()
+                Assert.Equal({New Point(90, 110), New Point(300, 200), New Point(500, 220)}, {Main.Location, Index.Location, FoodList.Location})
+            End Sub)
+    End Sub
 End Class
