@@ -195,4 +195,37 @@ Public Class JobTests
                 Assert.Equal({New Point(90, 110), New Point(300, 200), New Point(500, 220)}, {Main.Location, Index.Location, FoodList.Location})
             End Sub)
     End Sub
+
+    <Fact>
+    Sub Job9_PreviewAndPrintWalkTheRowsAcrossPagesAndLandscapeChangesLayout()
+        Dim path = IO.Path.GetTempFileName
+        IO.File.WriteAllLines(path, {"APPRONeasyV1, 150"}.Concat(Enumerable.Repeat("162,-1,100", 150)))
+        Run(Sub()
+                Fill(162, 41)
+                Main.dGmenu.CurrentCell = Main.dGmenu(0, 2)
+                Main.MenuItemInsert.PerformClick()
+                Dim pages As New List(Of Boolean)
+                AddHandler Main.PrintDocs.PrintPage, Sub(sender, e) pages.Add(e.HasMorePages)
+                Dim preview = Function()
+                                  pages.Clear()
+                                  Answer(AddressOf Main.MenuPreview.PerformClick, Function(f) pages.Count > 0 AndAlso Press("Close")(f))
+                                  Return pages.IndexOf(False) + 1
+                              End Function
+                Assert.Equal(1, preview())
+                Dim commands = DirectCast(GetType(mainfrm).GetField("PProcn", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Main), Collection)
+                Assert.Equal({"N", "L", "F", "L", "1", "S", "3", "L", "T", "L"}, commands.Cast(Of Object).Select(Function(c) CStr(c)))
+                pages.Clear()
+                Answer(AddressOf Main.MenuPrintGo.PerformClick, Press("OK"))
+                Assert.Equal({False}, pages)
+                load_treat(path)
+                Dim portrait = preview()
+                Dim landscape = Function(f As Form)
+                                    Controls(f).OfType(Of RadioButton).First(Function(r) r.Text.Replace("&", "") = "Landscape").Checked = True
+                                    Return Press("OK")(f)
+                                End Function
+                Answer(AddressOf Main.MenuPageSetup.PerformClick, landscape)
+                Assert.True(Main.PrintDocs.DefaultPageSettings.Landscape)
+                Assert.InRange(portrait, 2, preview() - 1)
+            End Sub)
+    End Sub
 End Class
