@@ -309,6 +309,9 @@ Lerr:
 
             PrintDlg.Document = PrintDocs
             If PrintDlg.ShowDialog() = DialogResult.OK Then
+                ' Mono's preview leaves its own controller on the document, which would print
+                ' to the preview again.
+                PrintDocs.PrintController = New Printing.StandardPrintController
                 PrintDocs.Print()
             End If
 

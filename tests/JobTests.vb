@@ -204,8 +204,11 @@ Public Class JobTests
                 Fill(162, 41)
                 Main.dGmenu.CurrentCell = Main.dGmenu(0, 2)
                 Main.MenuItemInsert.PerformClick()
-                Dim pages As New List(Of Boolean)
-                AddHandler Main.PrintDocs.PrintPage, Sub(sender, e) pages.Add(e.HasMorePages)
+                Dim pages As New List(Of Boolean), printed As Integer
+                AddHandler Main.PrintDocs.PrintPage, Sub(sender, e)
+                                                         pages.Add(e.HasMorePages)
+                                                         printed -= Not Main.PrintDocs.PrintController.IsPreview
+                                                     End Sub
                 Dim preview = Function()
                                   pages.Clear()
                                   Answer(AddressOf Main.MenuPreview.PerformClick, Function(f) pages.Count > 0 AndAlso Press("Close")(f))
@@ -217,6 +220,7 @@ Public Class JobTests
                 pages.Clear()
                 Answer(AddressOf Main.MenuPrintGo.PerformClick, Press("OK"))
                 Assert.Equal({False}, pages)
+                Assert.Equal(1, printed)
                 load_treat(path)
                 Dim portrait = preview()
                 Dim landscape = Function(f As Form)
