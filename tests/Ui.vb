@@ -11,8 +11,7 @@ Module Ui
     Sub Run(body As Action)
         OnThread(Sub()
                      Try
-                         FoodDataDir = IO.Path.GetDirectoryName(GetType(mainfrm).Assembly.Location) & IO.Path.DirectorySeparatorChar
-                         LoadFoodData()
+                         LoadData()
                          Arguments()
                          Main.Show()
                          body()
@@ -23,6 +22,12 @@ Module Ui
                          Next
                      End Try
                  End Sub)
+    End Sub
+
+    ''' <summary>Loads the food data from beside the program, as its Startup does.</summary>
+    Sub LoadData()
+        FoodDataDir = IO.Path.GetDirectoryName(GetType(mainfrm).Assembly.Location) & IO.Path.DirectorySeparatorChar
+        LoadFoodData()
     End Sub
 
     Sub OnThread(body As Action)
