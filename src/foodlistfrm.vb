@@ -54,6 +54,7 @@ Public Class foodlistfrm
         mainfrm.dGmenu(4, TargetRow).Tag = mainfrm.dGmenu(4, RowC).Value
         mainfrm.dGmenu(4, RowC).Style.ForeColor = Color.Black
         OneFoodSet(RowC)
+        totalUpdate()
         EditFlag = True
         TargetRow = RowC
         ChangeWeight()

@@ -57,11 +57,12 @@ Public Class JobTests
         Run(Sub()
                 FoodList.FoodListBox.Items.Add(New DictionaryEntry(41, NumtoName(41)))
                 FoodList.FoodListBox.SelectedIndex = 0
-                Assert.Equal({"使用重量:さつまいも（生）"}, Answer(Sub() Fire(FoodList, "OnKeyDown", New KeyEventArgs(Keys.Enter)), Reply(DialogResult.Cancel)))
+                Assert.Equal({"使用重量:さつまいも（生）"}, Answer(Sub() Fire(FoodList, "OnKeyDown", New KeyEventArgs(Keys.Enter)), Key(Keys.Escape)))
                 Assert.Equal("さつまいも（生）", Main.dGmenu(0, 1).Value)
                 Assert.Equal(100.0, CDbl(Main.dGmenu(4, 1).Value))
                 Assert.Equal(91.0, CDbl(Main.dGmenu(5, 1).Value))
                 Assert.Equal("", Main.dGmenu(19, 1).Value)
+                Assert.Equal(91.0, CDbl(Main.dGmenu(5, 0).Value))
                 Assert.Equal(3, Main.dGmenu.RowCount)
             End Sub)
     End Sub
@@ -79,8 +80,7 @@ Public Class JobTests
                 Main.dGmenu.CurrentCell = Main.dGmenu(0, 2)
                 Dim typed = Function(f As Form)
                                 DirectCast(f, weightfrm).WeightInput.Text = "50"
-                                DirectCast(f, weightfrm).WeightOKButton.PerformClick()
-                                Return True
+                                Return Key(Keys.Enter)(f)
                             End Function
                 Answer(AddressOf Main.MenuWeightEdit.PerformClick, typed)
                 Assert.Equal(45.5, CDbl(Main.dGmenu(5, 2).Value), 6)

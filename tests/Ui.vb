@@ -91,6 +91,14 @@ Module Ui
                End Function
     End Function
 
+    ''' <summary>An answer that presses a key in the window's focused control, as a user's key does.</summary>
+    Function Key(k As Keys) As Func(Of Form, Boolean)
+        Return Function(f)
+                   f.BeginInvoke(New Action(Sub() Fire(f.ActiveControl, "WndProc", Windows.Forms.Message.Create(f.ActiveControl.Handle, &H100, New IntPtr(k), IntPtr.Zero))))
+                   Return True
+               End Function
+    End Function
+
     ''' <summary>An answer that clicks the window's button with the given text.</summary>
     Function Press(text As String) As Func(Of Form, Boolean)
         Return Function(f)
@@ -113,7 +121,7 @@ Module Ui
     End Function
 
     ''' <summary>Raises a control's protected event method, as a user's double-click or key does.</summary>
-    Sub Fire(control As Control, method As String, args As EventArgs)
+    Sub Fire(control As Control, method As String, args As Object)
         control.GetType.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {args})
     End Sub
 
