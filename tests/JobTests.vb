@@ -175,25 +175,30 @@ Public Class JobTests
 
     <Fact>
     Sub Job10_QuitAsksToSaveEditsAndWindowsComeBackWhereTheyWereLeft()
-        Run(Sub()
-                Fill(41)
-                Dim first = Main
-                first.Location = New Point(90, 110)
-                Index.Show()
-                Index.Location = New Point(300, 200)
-                FoodList.Location = New Point(500, 220)
-                Assert.Equal({"作業中の献立データを保存しますか?"}, Answer(AddressOf Main.MenuEnd.PerformClick, Reply(DialogResult.Cancel)))
-                Assert.True(first.Visible)
-                Answer(AddressOf first.Close, Reply(DialogResult.No))
-                Assert.True(first.IsDisposed)
-                Index.Dispose()
-                FoodList.Dispose()
-                Main.Show()
-                Index.Show()
-                FoodList.FoodListBox.Items.Add(New DictionaryEntry(41, NumtoName(41)))
-                FoodList.Show()
-                Assert.Equal({New Point(90, 110), New Point(300, 200), New Point(500, 220)}, {Main.Location, Index.Location, FoodList.Location})
-            End Sub)
+        Dim places = {New Point(90, 110), New Point(300, 200), New Point(500, 220)}
+        Dim seen As New List(Of Point())
+        Dim quit = Sub(edited As Boolean)
+                       Main.MenufoodSelect.PerformClick()
+                       Fire(Index.IndexListBox, "OnDoubleClick", EventArgs.Empty)
+                       Dim windows As Form() = {Main, Index, FoodList}
+                       seen.Add(windows.Select(Function(w) w.Location).ToArray)
+                       For i = 0 To 2
+                           windows(i).Location = places(i) + New Size(seen.Count, 0)
+                       Next
+                       If edited Then
+                           Fill(41)
+                           Assert.Equal({"作業中の献立データを保存しますか?"}, Answer(AddressOf Main.MenuEnd.PerformClick, Reply(DialogResult.Cancel)))
+                           Assert.True(Main.Visible)
+                           Answer(AddressOf Main.Close, Reply(DialogResult.No))
+                       Else
+                           Main.MenuEnd.PerformClick()
+                       End If
+                   End Sub
+        Start(Sub() quit(False))
+        Start(Sub() quit(True))
+        Start(Sub() quit(False))
+        Assert.Equal(places.Select(Function(p) p + New Size(1, 0)), seen(1))
+        Assert.Equal(places.Select(Function(p) p + New Size(2, 0)), seen(2))
     End Sub
 
     <Fact>

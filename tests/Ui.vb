@@ -30,6 +30,36 @@ Module Ui
         LoadFoodData()
     End Sub
 
+    ''' <summary>
+    ''' Starts the program on a new STA thread as My.Application does, runs body once the splash has
+    ''' come and gone and mainfrm shows, and returns when the program ends.
+    ''' </summary>
+    Sub Start(body As Action)
+        Dim failure As Exception = Nothing
+        OnThread(Sub()
+                     Dim splash = My.MyProject.Forms.Splashfrm, splashSeen As Boolean
+                     AddHandler splash.VisibleChanged, Sub() splashSeen = splashSeen Or splash.Visible
+                     Dim timer As New Timer With {.Interval = 100}
+                     AddHandler timer.Tick,
+                         Sub()
+                             If splashSeen AndAlso Not splash.Visible AndAlso Application.OpenForms.OfType(Of mainfrm).Any(Function(m) m.Visible) Then
+                                 timer.Stop()
+                                 Try
+                                     body()
+                                 Catch ex As Exception
+                                     failure = ex
+                                     EditFlag = False
+                                     Main.Close()
+                                 End Try
+                             End If
+                         End Sub
+                     timer.Start()
+                     My.MyProject.Application.Run(New String() {})
+                     EditFlag = False
+                 End Sub)
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
     Sub OnThread(body As Action)
         Dim failure As Exception = Nothing
         Dim t As New Threading.Thread(
@@ -72,7 +102,8 @@ Module Ui
         timer.Start()
         action()
         timer.Stop()
-        Application.DoEvents()
+        ' Once mainfrm has closed, a DoEvents would take the message that ends the program.
+        If Application.OpenForms.OfType(Of mainfrm).Any Then Application.DoEvents()
         Assert.Equal(answers.Length, seen.Count)
         Return seen
     End Function
