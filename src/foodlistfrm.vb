@@ -31,6 +31,8 @@ Public Class foodlistfrm
 
     Private Sub FoodListBox_DoubleClick(sender As Object, e As EventArgs) Handles FoodListBox.DoubleClick
         Dim RowC As Integer
+        ' A list refilled by indexfrm has nothing selected until the user picks a food.
+        If FoodListBox.SelectedIndex = -1 Then Exit Sub
         Dim KEY As Integer = FoodListBox.SelectedItem.key
         ' Example with RowCount 5: cursor on row 4 gives RowC 4 and adds row 5 for the cursor;
         ' cursor on an empty row 2 fills row 2 and moves to row 3.
@@ -51,7 +53,7 @@ Public Class foodlistfrm
         mainfrm.dGmenu(0, RowC).Tag = KEY
         mainfrm.dGmenu(1, RowC).Tag = -1
         mainfrm.dGmenu(4, RowC).Value = "100.0"
-        mainfrm.dGmenu(4, TargetRow).Tag = mainfrm.dGmenu(4, RowC).Value
+        mainfrm.dGmenu(4, RowC).Tag = mainfrm.dGmenu(4, RowC).Value
         mainfrm.dGmenu(4, RowC).Style.ForeColor = Color.Black
         OneFoodSet(RowC)
         totalUpdate()

@@ -33,6 +33,9 @@ Public Class JobTests
                 Assert.True(FoodList.Visible)
                 Assert.Equal(Enumerable.Range(41, 14), Listed.Select(Function(d) CInt(d.Key)))
                 Assert.Equal("さつまいも（生）", Listed(0).Value)
+                Fire(Index.IndexListBox, "OnDoubleClick", EventArgs.Empty)
+                FoodList.FoodOKButton.PerformClick()
+                Assert.Equal(2, Main.dGmenu.RowCount)
             End Sub)
     End Sub
 
@@ -64,6 +67,10 @@ Public Class JobTests
                 Assert.Equal("", Main.dGmenu(19, 1).Value)
                 Assert.Equal(91.0, CDbl(Main.dGmenu(5, 0).Value))
                 Assert.Equal(3, Main.dGmenu.RowCount)
+                Fill(162, 1)
+                Answer(AddressOf Main.MenuFileClose.PerformClick, Reply(DialogResult.No))
+                Fill(41)
+                Assert.Equal({"【合計】", "さつまいも（生）", Nothing}, Column(0))
             End Sub)
     End Sub
 
