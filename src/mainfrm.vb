@@ -100,8 +100,8 @@ Lerr:
 
         TargetRow = dGmenu.CurrentCell.RowIndex
         ' Only rows with a food name in column 0 can have their weight changed; an empty or unset
-        ' cell counts as blank.
-        If Not dGmenu(0, TargetRow).Value = "" Then ChangeWeight()
+        ' cell counts as blank, and the total row is refused.
+        If TargetRow > 0 AndAlso Not dGmenu(0, TargetRow).Value = "" Then ChangeWeight()
 
     End Sub
     Private Sub MenufoodDelete_Click(sender As Object, e As EventArgs) Handles MenufoodDelete.Click, ToolFoodDelete.Click, ContextMenuFoodDelete.Click

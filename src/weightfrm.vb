@@ -51,7 +51,9 @@ Public Class weightfrm
         Dim DefaultWeight As Double
         Dim fraction As Double
         '数量コンボボックスと、重量テキストボックスがともに空で決定ボタンが押されるとエラー
-        If WeightGet.Text = "" And WeightInput.Text = "" Then
+        ' So is a typed weight that is no number, or, without one, no size or a quantity that is
+        ' neither a number nor a fraction of two numbers.
+        If WeightInput.Text = "" And (SizeGet.SelectedIndex = -1 Or Not Split(WeightGet.Text, "/", 2).All(Function(p) IsNumeric(p))) Or WeightInput.Text <> "" And Not IsNumeric(WeightInput.Text) Then
             MsgBox("使用重量が設定されていません。", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "APPRONeasy")
             Exit Sub
         End If

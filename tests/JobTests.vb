@@ -92,14 +92,25 @@ Public Class JobTests
                 Answer(AddressOf Main.MenuWeightEdit.PerformClick, typed)
                 Assert.Equal(45.5, CDbl(Main.dGmenu(5, 2).Value), 6)
                 Assert.Equal(28.8 + 45.5, CDbl(Main.dGmenu(5, 0).Value), 6)
-                Dim empty = Function(f As Form)
-                                DirectCast(f, weightfrm).WeightGet.Text = ""
-                                DirectCast(f, weightfrm).WeightInput.Text = ""
-                                f.BeginInvoke(New Action(AddressOf DirectCast(f, weightfrm).WeightOKButton.PerformClick))
-                                Return True
-                            End Function
-                Assert.Equal({"使用重量:さつまいも（生）", "使用重量が設定されていません。", "使用重量:さつまいも（生）"},
-                             Answer(AddressOf Main.MenuWeightEdit.PerformClick, empty, Reply(DialogResult.OK), Reply(DialogResult.Cancel)))
+                Dim refused = Function(quantity As String, grams As String) Function(f As Form)
+                                                                              DirectCast(f, weightfrm).WeightGet.Text = quantity
+                                                                              DirectCast(f, weightfrm).WeightInput.Text = grams
+                                                                              f.BeginInvoke(New Action(AddressOf DirectCast(f, weightfrm).WeightOKButton.PerformClick))
+                                                                              Return True
+                                                                          End Function
+                Fill(5)
+                ' Both empty, grams that are no number, a mistyped fraction, a quantity for a food
+                ' without sizes: each is refused and leaves the grid as it was.
+                For Each c In {(2, "", ""), (2, "", "abc"), (1, "x/2", ""), (3, "1", "")}
+                    Main.dGmenu.CurrentCell = Main.dGmenu(0, c.Item1)
+                    Dim title = "使用重量:" & Main.dGmenu(0, c.Item1).Value
+                    Assert.Equal({title, "使用重量が設定されていません。", title},
+                                 Answer(AddressOf Main.MenuWeightEdit.PerformClick, refused(c.Item2, c.Item3), Reply(DialogResult.OK), Reply(DialogResult.Cancel)))
+                Next
+                Assert.Equal(28.8 + 45.5 + 239, CDbl(Main.dGmenu(5, 0).Value), 6)
+                ' The total row opens no dialog.
+                Main.dGmenu.CurrentCell = Main.dGmenu(0, 0)
+                Answer(AddressOf Main.MenuWeightEdit.PerformClick)
             End Sub)
     End Sub
 
