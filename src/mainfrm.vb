@@ -167,6 +167,9 @@ Lerr:
                 jL = dGmenu.SelectedCells(i).RowIndex
             End If
         Next i
+        ' The last row stays, as in the single delete; selecting it alone deletes nothing.
+        jL = Math.Min(jL, dGmenu.RowCount - 2)
+        If jH > jL Then Exit Sub
         If jH <= 0 Then
             MsgBox("合計行は削除できません。", MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "APPRONeasy")
             Exit Sub

@@ -133,6 +133,7 @@ Public Class JobTests
                 Assert.Contains("精白米（米）", Clipboard.GetText)
                 Assert.Contains("301", Clipboard.GetText)
                 Main.dGmenu(0, 3).Selected = True
+                Main.dGmenu(0, 4).Selected = True
                 Assert.Equal({"【 精白米（米） ～ りんご（生） 】を一括削除します。"}, Answer(AddressOf Main.MenuAllFoodDelete.PerformClick, Reply(DialogResult.OK)))
                 Assert.Equal({"【合計】", Nothing}, Column(0))
                 Main.MenuAllFoodSelect.PerformClick()
