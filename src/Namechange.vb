@@ -1,11 +1,10 @@
-' The dialog renames the current menu. It rejects empty input, puts the trimmed name into
+' The dialog renames the current menu. It rejects an empty name, puts the trimmed name into
 ' mainfrm's title, clears mainfrm.Tag and sets EditFlag.
 Public Class namechange
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
 
-        ' Only zero-length text is rejected; text of spaces alone passes and is trimmed to empty
-        ' below.
-        If Me.MenuNameChangeTBox.Text.Length = 0 Then
+        ' Text of spaces alone is rejected too, since the name is trimmed below.
+        If Trim(Me.MenuNameChangeTBox.Text).Length = 0 Then
             MsgBox("新しい献立名が設定されていません。", vbOKOnly + vbExclamation, "APPRONEasy")
             Me.MenuNameChangeTBox.Focus()
             Exit Sub

@@ -273,13 +273,14 @@ Module appron
 
     ''' <summary>
     ''' Writes a header line with the format tag and row count, then one line per ingredient row.
-    ''' Any error shows a message and returns False.
+    ''' Any error closes the file, shows a message and returns False.
     ''' </summary>
     Public Function save_treat(ByRef FileName As String) As Boolean
         Dim lineText As String
+        Dim MyWriter As System.IO.StreamWriter = Nothing
         On Error GoTo L0
         With My.Computer.FileSystem
-            Dim MyWriter As System.IO.StreamWriter, i As Integer
+            Dim i As Integer
             MyWriter = .OpenTextFileWriter(FileName, False, System.Text.Encoding.Default)
             ' Rows 1 to RowCount-2 are written, excluding totals row 0 and the last grid row.
             lineText = "APPRONeasyV1" & ", " & (mainfrm.dGmenu.RowCount - 2)
@@ -300,6 +301,7 @@ Module appron
             Return True
         End With
 L0:
+        If MyWriter IsNot Nothing Then MyWriter.Close()
         MsgBox("献立ファイルを保存できませんでした。", MsgBoxStyle.Exclamation, "APPRONeasy")
         Return False
     End Function

@@ -22,7 +22,7 @@ Public Class mainfrm
 
     Private Sub mainfrm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Any runtime error below, including a struct.dat with more lines than columns, jumps to
-        ' Lerr, which shows Err.Number in a critical message box and leaves Load.
+        ' Lerr, which shows Err.Number in a critical message box and closes the window.
         On Error GoTo Lerr
         PProcn = New Collection
         Dim i As Integer
@@ -85,6 +85,7 @@ Public Class mainfrm
         Exit Sub
 Lerr:
         MsgBox("重大なエラー発生(Error No.=" & Err.Number & ")によりプログラムを終了します。" & vbCrLf & "(プログラムの再インストールを奨励)", MsgBoxStyle.Critical Or MsgBoxStyle.OkOnly, "APPRONeasy")
+        Close()
 
     End Sub
     Private Sub MenuEnd_Click(sender As Object, e As EventArgs) Handles MenuEnd.Click
@@ -482,10 +483,12 @@ Lerr:
             ' A new page starts once less than one name-font line remains above the bottom margin.
             If (yW + fNomal.Height) >= (y + h) Then
                 e.HasMorePages = True
+                fColumn.Dispose() : fNomal.Dispose() : sf.Dispose()
                 Exit Sub
             End If
         Loop
         e.HasMorePages = False
+        fColumn.Dispose() : fNomal.Dispose() : sf.Dispose()
         ' Resetting the cursor lets the same list print again, such as printing after a preview.
         PProcP = 1
     End Sub
@@ -576,9 +579,9 @@ Lerr:
         End If
 
         With My.Computer.Registry
-            ' The state is always saved, but position and size only for a normal window, so
-            ' closing while maximized keeps the last normal bounds.
-            .SetValue("HKEY_CURRENT_USER\software\APPRONeasy", "main_s", CType(Me.WindowState, Integer))
+            ' The state is always saved, a minimized window as normal, but position and size only
+            ' for a normal window, so closing while maximized keeps the last normal bounds.
+            .SetValue("HKEY_CURRENT_USER\software\APPRONeasy", "main_s", CType(If(Me.WindowState = FormWindowState.Minimized, FormWindowState.Normal, Me.WindowState), Integer))
             If Me.WindowState = FormWindowState.Normal Then
                 .SetValue("HKEY_CURRENT_USER\software\APPRONeasy", "main_x", Me.Location.X)
                 .SetValue("HKEY_CURRENT_USER\software\APPRONeasy", "main_y", Me.Location.Y)
