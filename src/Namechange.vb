@@ -33,7 +33,7 @@ Public Class namechange
     Private Sub namechange_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.MenuNameChangeTBox.SelectionStart = 0
         ' Selects any text already in the box so that typing replaces it.
-        Me.MenuNameChangeTBox.SelectionLength() = Me.MenuNameChangeTBox.Text.Length
+        Me.MenuNameChangeTBox.SelectionLength = Me.MenuNameChangeTBox.Text.Length
     End Sub
 
     Private Sub MenuNameChangeTBox_KeyDown(sender As Object, e As KeyEventArgs) Handles MenuNameChangeTBox.KeyDown

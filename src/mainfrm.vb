@@ -191,7 +191,7 @@ Lerr:
         ' The title is "APPRONeasy Ver.1.0: 【name】"; the name starts at character 22 and Len-22
         ' drops the closing 】. For 【朝食】 the title is 24 characters and Mid returns the 2
         ' characters 朝食.
-        namechange.MenuNameChangeTBox.Text() = Mid(Text, 22, Len(Text) - 22)
+        namechange.MenuNameChangeTBox.Text = Mid(Text, 22, Len(Text) - 22)
         namechange.ShowDialog()
 
     End Sub
@@ -370,7 +370,7 @@ Lerr:
 
 
         '用紙設定の取得
-        With PrintDocs.DefaultPageSettings()
+        With PrintDocs.DefaultPageSettings
             '用紙方向
             If .Landscape Then
                 ' In landscape, paper width and height are swapped so h and w describe the page as

@@ -3,8 +3,6 @@
 ' is centred on mainfrm. When shown, the first size is picked if there are sizes; otherwise focus
 ' goes to the grams box. The size and unit lists are parallel, so index i of one pairs with index
 ' i of the other. OK writes the grid cells, sets EditFlag, then calls reCulc and totalUpdate.
-Imports System.Windows.Forms
-Imports System.Drawing
 Public Class weightfrm
     Private Sub weightfrm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         '重量コンボボックスの有効桁数を宣言している
