@@ -44,7 +44,6 @@ Public Class namechange
             Case Keys.Escape
                 Cancel_Button_Click(sender, e)
         End Select
-        Exit Sub
     End Sub
 
 End Class

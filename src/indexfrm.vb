@@ -141,7 +141,6 @@ Public Class indexfrm
         e.Cancel = True
         IndexCancelButton_Click(sender, e)
         '登録はインスタンス破壊時に処理
-        Exit Sub
     End Sub
     ''' <summary>
     ''' KeyPreview is set in the designer, so these keys reach the form whichever control has focus.
@@ -152,7 +151,6 @@ Public Class indexfrm
         ElseIf e.KeyCode = Keys.Enter Then
             IndexOKButton_Click(sender, e)
         End If
-        Exit Sub
     End Sub
 
     Private Sub indexfrm_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed

@@ -32,11 +32,11 @@ Public Class mainfrm
         With My.Computer.Registry
             ' Missing settings fall back to a normal window 782 by 554 at (37, 29); bounds are
             ' applied only to a normal window, matching what mainfrm_Closing writes.
-            Me.WindowState = CType(.GetValue("HKEY_CURRENT_USER\software\APPRONeasy", "main_s", FormWindowState.Normal), FormWindowState)
+            Me.WindowState = .GetValue("HKEY_CURRENT_USER\software\APPRONeasy", "main_s", FormWindowState.Normal)
             If WindowState = FormWindowState.Normal Then
-                Location = New System.Drawing.Point(CType(.GetValue("HKEY_CURRENT_USER\software\APPRONeasy", "main_x", 37), Integer), CType(.GetValue("HKEY_CURRENT_USER\software\APPRONeasy", "main_y", 29), Integer))
-                Width = CType(.GetValue("HKEY_CURRENT_USER\software\APPRONeasy", "main_w", 782), Integer)
-                Height = CType(.GetValue("HKEY_CURRENT_USER\software\APPRONeasy", "main_h", 554), Integer)
+                Location = New System.Drawing.Point(.GetValue("HKEY_CURRENT_USER\software\APPRONeasy", "main_x", 37), .GetValue("HKEY_CURRENT_USER\software\APPRONeasy", "main_y", 29))
+                Width = .GetValue("HKEY_CURRENT_USER\software\APPRONeasy", "main_w", 782)
+                Height = .GetValue("HKEY_CURRENT_USER\software\APPRONeasy", "main_h", 554)
             End If
         End With
         Me.Refresh()
@@ -228,7 +228,6 @@ Lerr:
         End If
     End Sub
     Private Sub MenuFileClose_Click(sender As Object, e As EventArgs) Handles MenuFileClose.Click
-        Dim saveFileDlg As New SaveFileDialog
         Dim row As Integer
 
 
@@ -248,14 +247,12 @@ Lerr:
     End Sub
 
     Private Sub MenuFileSave_Click(sender As Object, e As EventArgs) Handles MenuFileSave.Click, ToolFileSave.Click
-        Dim filename As String
 
         ' An empty Tag means the menu has no file yet, so the save-as path is taken.
         If Trim(Tag) = "" Then
             MenuSaveAs_Click(sender, e)
         Else
-            filename = Trim(Tag)
-            If save_treat(filename) = True Then
+            If save_treat(Trim(Tag)) = True Then
                 EditFlag = False
             End If
         End If
@@ -264,7 +261,7 @@ Lerr:
 
     Private Sub MenuSaveAs_Click(sender As Object, e As EventArgs) Handles MenuSaveAs.Click
         Dim saveFileDlg As New SaveFileDialog
-        Dim retfilename, filename As String
+        Dim retfilename As String
 
         With saveFileDlg
             .InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
@@ -275,8 +272,7 @@ Lerr:
                 If save_treat(retfilename) = True Then
                     ' After a successful save the title name becomes the file name without
                     ' extension, and Tag keeps the full path for later overwrite saves.
-                    filename = Path.GetFileNameWithoutExtension(retfilename)
-                    Text = "APPRONeasy Ver.1.0: 【" & filename & "】"
+                    Text = "APPRONeasy Ver.1.0: 【" & Path.GetFileNameWithoutExtension(retfilename) & "】"
                     Tag = retfilename
                     EditFlag = False
                 End If

@@ -47,7 +47,6 @@ Public Class weightfrm
 
     Private Sub WeightOKButton_Click(sender As Object, e As EventArgs) Handles WeightOKButton.Click
         Dim DefaultWeight As Double
-        Dim fraction As Double
         '数量コンボボックスと、重量テキストボックスがともに空で決定ボタンが押されるとエラー
         ' So is a typed weight that is no number, or, without one, no size or a quantity that is
         ' neither a number nor a fraction of two numbers.
@@ -83,8 +82,7 @@ Public Class weightfrm
                 DefaultWeight = CDbl(WeightGet.Text) * CDbl(UnitGet.Items(UnitGet.SelectedIndex).key)
 
             Else
-                fraction = fractionCulc(WeightGet.Text)
-                DefaultWeight = fraction * CDbl(UnitGet.Items(UnitGet.SelectedIndex).key)
+                DefaultWeight = fractionCulc(WeightGet.Text) * CDbl(UnitGet.Items(UnitGet.SelectedIndex).key)
 
             End If
             '品数が入力されていない場合全て使う -> 重量をグレーで表示
